@@ -9,6 +9,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Public Class labresult_resultsemenanalysis_aspx
     Inherits LabResult_ResultSemenAnalysis
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
