@@ -14,7 +14,7 @@ as_postgres() { runuser -u postgres -- "$@"; }
 as_postgres psql -tAc "SELECT 1 FROM pg_roles WHERE rolname = 'lab'" | grep -q 1 || as_postgres psql -c "CREATE ROLE lab LOGIN PASSWORD 'lab'"
 as_postgres psql -tAc "SELECT 1 FROM pg_database WHERE datname = 'lab'" | grep -q 1 || as_postgres createdb -O lab lab
 for sql in db/schema.sql stubs/sample-data.sql; do
-    [ -f "$sql" ] && psql -q -v ON_ERROR_STOP=1 "postgresql://lab:lab@127.0.0.1/lab" -f "$sql"
+    [ -f "$sql" ] && PGOPTIONS=--client-min-messages=warning psql -q -v ON_ERROR_STOP=1 "postgresql://lab:lab@127.0.0.1/lab" -f "$sql"
 done
 
 run=$(mktemp -d /tmp/labsite.XXXXXX)
@@ -42,6 +42,6 @@ trap "kill \$(jobs -p) 2>/dev/null" EXIT
 trap "exit 143" INT TERM
 fastcgi-mono-server4 /applications=/:"$here/site/" /socket=tcp:127.0.0.1:$fastcgi_port > "$run/fastcgi.log" 2>&1 &
 nginx -c "$run/nginx.conf" &
-echo "Site: http://127.0.0.1:$port/LabResult/ResultSemenAnalysis.aspx?bmcCnt=1&BmcSlno=B1001&Mainpro=CP01&Subpro=SA01&namemainproc=Semen%20Analysis&ptType="
-echo "Sign in first: http://127.0.0.1:$port/Login.aspx (logs in $run)"
+echo "Open (signs in, then shows the sample bill): http://127.0.0.1:$port/Login.aspx?UserCode=LABUSER&UserName=Lab%20User&HoCode=H01&LbCode=LB01&OutletCode=OU01&ReturnUrl=%2FLabResult%2FResultSemenAnalysis.aspx%3FbmcCnt%3D1%26BmcSlno%3DB1001%26Mainpro%3DCP01%26Subpro%3DSA01%26namemainproc%3DSemen%2520Analysis%26ptType%3D"
+echo "Logs: $run"
 wait

@@ -100,7 +100,8 @@ Namespace Cylaza.Mediware.CAS.Core
             "abs_sperm_count, abs_sperm_unit, abs_sperm_normal, fruct_estimation, fruct_estimation_normal, smn_comments, clinic_details, " &
             "sac_oval, sac_ovalrange, sac_round, sac_roundrange, sac_double, sac_tapering, sac_rudimentary, sac_spermaug, sac_spermaugnormal"
 
-        ''' <summary>The bill's entered results in a lab; the condition is SQL on TESTRESULT, the test line, appended as given.</summary>
+        ''' <summary>The bill's entered results in a lab; the condition is SQL on TESTRESULT, the test line, appended as given.
+        ''' The result screen passes the patient and sample numbers empty and the three flags False: they are not used here.</summary>
         Public Function GetResultVerification(ByVal patientNo As String, ByVal lbCode As String, ByVal condition As String, ByVal hoCode As String, ByVal bmcSlno As String,
                                               ByVal sampleNo As String, ByVal verifiedOnly As Boolean, ByVal pendingOnly As Boolean, ByVal printedOnly As Boolean) As DataTable
             Return Db.Fill("SELECT TESTRESULT.tsc_printed, TESTRESULT.tsc_resulthide, TESTRESULT.bmc_slno, TESTRESULT.bmc_cnt, b.bm_no, TESTRESULT.pd_code, TESTRESULT.tsc_pdcodesub, " &
