@@ -283,15 +283,15 @@ Partial Public Class LabResult_ResultSemenAnalysis
             ItemSemen.PdCode = hdnTestGroup.Value.Trim()
             ItemSemen.PdSubCode = hdnTestCode.Value.Trim()
             ItemSemen.BmcCnt = hdnBillNo.Value.Trim()
-            ItemSemen.SAC_OVAL = txtOval.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_OVALRANGE = txtOvalRange.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_ROUND = txtRound.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_ROUNDRANGE = txtRoundRange.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_DOUBLE = txtDouble.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_TAPERING = txtTapering.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_RUDIMENTARY = txtRudimentary.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_SPERMAUG = txtSpermAuglutination.Value.Trim.Replace("'", "''")
-            ItemSemen.SAC_SPERMAUGNORMAL = txtSpermAuglutinationRange.Value.Trim.Replace("'", "''")
+            ItemSemen.SAC_OVAL = txtOval.Value.Trim
+            ItemSemen.SAC_OVALRANGE = txtOvalRange.Value.Trim
+            ItemSemen.SAC_ROUND = txtRound.Value.Trim
+            ItemSemen.SAC_ROUNDRANGE = txtRoundRange.Value.Trim
+            ItemSemen.SAC_DOUBLE = txtDouble.Value.Trim
+            ItemSemen.SAC_TAPERING = txtTapering.Value.Trim
+            ItemSemen.SAC_RUDIMENTARY = txtRudimentary.Value.Trim
+            ItemSemen.SAC_SPERMAUG = txtSpermAuglutination.Value.Trim
+            ItemSemen.SAC_SPERMAUGNORMAL = txtSpermAuglutinationRange.Value.Trim
             If chkHideResult.Checked = True Then
                 ItemSemen.HideResult = "Y"
             Else

@@ -25,6 +25,7 @@ Public Class ResultScreenTests
         Assert.StartsWith("02/12/2026 10:00", page.Field("txtCollectedat"))
         Assert.Equal("Tech " & bill.Id, page.Field("txtLabTechnician"))
         Assert.Equal("U", page.Field("hdnRequiredAction"))
+        Assert.Contains("$(document).on('click', '#btnclose', function () { closethewindow(); });", page.Html)
     End Sub
 
     <Fact>
@@ -34,7 +35,7 @@ Public Class ResultScreenTests
         page.Open()
         Assert.Equal("I", page.Field("hdnRequiredAction"))
 
-        page.Save(ValidTimes.Concat({("txtColor", "White"), ("txtActivelyMotileFirstHR", "40"), ("chkProvisionalResult", "on")}).ToArray())
+        page.Save(ValidTimes.Concat({("txtColor", "White"), ("txtActivelyMotileFirstHR", "40"), ("txtOval", "it's oval"), ("chkProvisionalResult", "on")}).ToArray())
         Assert.Contains("ShowSuccess();", page.Html)
         Assert.Equal("U", page.Field("hdnRequiredAction"))
         Assert.Equal("White", page.Field("txtColor"))
@@ -47,6 +48,8 @@ Public Class ResultScreenTests
         Assert.Contains("ShowSuccess();", page.Html)
         Assert.Equal(1L, LabDb.Scalar("SELECT count(*) FROM semen_analysis WHERE bmc_slno = @p0", bill.BmcSlno))
         Assert.Equal("Grey", CStr(LabDb.Scalar("SELECT colour FROM semen_analysis WHERE smn_slno = @p0", serial)))
+        Assert.Equal("it's oval", CStr(LabDb.Scalar("SELECT sac_oval FROM semen_analysis WHERE smn_slno = @p0", serial)))
+        Assert.Equal("it's oval", page.Field("txtOval"))
         Assert.Equal("EYT" & bill.Id, CStr(LabDb.Scalar("SELECT tsc_resultstatus || tsc_entry || tsc_labtech FROM bill_test WHERE bmc_slno = @p0", bill.BmcSlno)))
     End Sub
 
