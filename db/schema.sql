@@ -24,7 +24,7 @@ CREATE TABLE IF NOT EXISTS bill (
     patient_no varchar(20) NOT NULL REFERENCES patient,
     doctor_code varchar(10) REFERENCES doctor,
     hospital_code varchar(10) NOT NULL REFERENCES hospital,
-    bmc_ipop varchar(1) NOT NULL,                 -- I inpatient, O outpatient
+    bmc_ipop varchar(1),                          -- I inpatient, O outpatient
     billed_dt timestamp NOT NULL
 );
 

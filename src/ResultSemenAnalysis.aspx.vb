@@ -50,7 +50,7 @@ Partial Public Class LabResult_ResultSemenAnalysis
                             DivPtId.InnerText = ""
                             hdnPatientNo.Value = ""
                         End If
-                        If Not IsNothing(tbHdrDtls.Rows(0)("BMC_IPOP")) Then
+                        If Not IsDBNull(tbHdrDtls.Rows(0)("BMC_IPOP")) Then
                             If (tbHdrDtls.Rows(0)("BMC_IPOP").Trim.Length > 0) Then
                                 Dim tag As Object = tbHdrDtls.Rows(0)("BMC_IPOP").Trim
                                 If tag = "I" Then
@@ -190,7 +190,7 @@ Partial Public Class LabResult_ResultSemenAnalysis
             sample.Visible = False
         Else
             sampleHead.Visible = True
-            sampleHead.Visible = True
+            sample.Visible = True
         End If
     End Sub
 

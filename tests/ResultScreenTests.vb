@@ -26,6 +26,11 @@ Public Class ResultScreenTests
         Assert.Equal("Tech " & bill.Id, page.Field("txtLabTechnician"))
         Assert.Equal("U", page.Field("hdnRequiredAction"))
         Assert.Contains("$(document).on('click', '#btnclose', function () { closethewindow(); });", page.Html)
+
+        LabDb.Scalar("UPDATE bill SET bmc_ipop = NULL WHERE bmc_slno = @p0", bill.BmcSlno)
+        page.Open()
+        Assert.Equal("", page.Text("DivpatType"))
+        Assert.Equal("Patient " & bill.Id, page.Text("DivPtName"))
     End Sub
 
     <Fact>
