@@ -2,7 +2,6 @@ Imports Cylaza.Mediware.CAS.Domain
 Imports Cylaza.Mediware.CAS.Core
 Imports System.Globalization
 Imports System.Web
-Imports System.Web.UI.WebControls
 
 Partial Public Class LabResult_ResultSemenAnalysis
     Inherits System.Web.UI.Page
@@ -24,7 +23,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
                     End If
                     Dim patientName As String = ""
                     Dim tbWorkNum As New DataTable
-                    tbWorkNum = New DataTable
                     tbWorkNum = New LabResultBLL().GetSampleAndWorkNum(hdnBillBookNo.Value.Trim, hdnBillNo.Value.Trim, hdnTestCode.Value.Trim, hdnTestGroup.Value.Trim)
                     If tbWorkNum.Rows.Count > 0 Then
                         If Not IsDBNull(tbWorkNum.Rows(0)("BilledDT")) Then
@@ -34,7 +32,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
                         DivSampleNo.InnerText = IIf(Not IsDBNull(tbWorkNum.Rows(0)("SampleNum")), tbWorkNum.Rows(0)("SampleNum").ToString.Trim, "")
                     End If
                     Dim tbHdrDtls As DataTable
-                    tbHdrDtls = New DataTable
                     tbHdrDtls = New LabResultBLL().GetHeaderDetailsForResultScreen(hdnBillBookNo.Value.Trim)
                     If tbHdrDtls.Rows.Count > 0 Then
                         If Not IsDBNull(tbHdrDtls.Rows(0)("BM_NO")) Then
@@ -115,7 +112,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
                                 strAge += tbHdrDtls.Rows(0)("PTN_DAYAGE").ToString & "D"
                             End If
                         End If
-                        Dim ageVal As String = ""
                         If Not IsDBNull(tbHdrDtls.Rows(0)("PatientAge")) Then
                             hdnYearAge.Value = tbHdrDtls.Rows(0)("PTN_YEARAGE").ToString.Trim
                             hdnMothAge.Value = tbHdrDtls.Rows(0)("PTN_MONTHAGE").ToString.Trim
@@ -145,7 +141,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
                     Else
                         txtLabTechnician.Disabled = True
                     End If
-                    amt = 0
                     amt = CType(ViewState("Rights"), DataTable).Select("CMENU_UNIQUEID='PROVI_RESULTMARK_INENTRY'").Count
                     If amt > 0 Then
                         chkProvisionalResult.Attributes.Remove("disabled")
@@ -206,13 +201,10 @@ Partial Public Class LabResult_ResultSemenAnalysis
             ItemSemen.ProvisionalDiagnosis = txtProvDiag.Value.Trim
             Dim dtReturn As SemenAnalysisDto
             Dim DateVariable As DateTime
-            DateVariable = New DateTime()
             DateVariable = Convert.ToDateTime(txtCollectedat.Value.Trim, dtiFormat)
             ItemSemen.CollectedDateTime = DateVariable
-            DateVariable = New DateTime()
             DateVariable = Convert.ToDateTime(txtExaminedat.Value.Trim, dtiFormat)
             ItemSemen.ExaminedDateTime = DateVariable
-            DateVariable = New DateTime()
             DateVariable = Convert.ToDateTime(hdnBilledDate.Value.Trim, dtiFormat)
 
             If ItemSemen.ExaminedDateTime < ItemSemen.CollectedDateTime Then
@@ -424,7 +416,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
     Public Sub LoadPreviousDataIfExists()
         Dim tbPrevData As New DataTable
         Dim LabTechLoaded As Boolean = False
-        tbPrevData = New DataTable
         tbPrevData = New LabResultBLL().GetExistingSemenAnalysisResult(hdnBillBookNo.Value.Trim(), hdnBillNo.Value.Trim(), hdnTestCode.Value.Trim())
         If tbPrevData.Rows.Count > 0 Then
             RunScript("$('#btnPrint').removeAttr('disabled');", True)
@@ -748,7 +739,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
             hdnRequiredAction.Value = "I"
             RunScript("$('#btnPrint').attr('disabled','disabled');", True)
         End If
-        tbPrevData = New DataTable
         tbPrevData = New LabResultBLL().GetProvionalAndHideStatus(hdnBillBookNo.Value.Trim(), hdnBillNo.Value.Trim(), hdnTestCode.Value.Trim(), hdnTestGroup.Value.Trim())
         If tbPrevData.Rows.Count > 0 Then
 
@@ -853,7 +843,6 @@ Partial Public Class LabResult_ResultSemenAnalysis
                 Dim rowFin As DataRow
                 Dim rowData As DataRow
                 Dim hideOption As Integer = 0
-                hideOption = 0
                 hideOption = CType(ViewState("Rights"), DataTable).Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count
 
                 tbFinal.Columns.Add("BmcSlno")
@@ -934,9 +923,7 @@ Partial Public Class LabResult_ResultSemenAnalysis
         Dim genfun As New GenFunction
         Try
             Dim id As String = ""
-            Dim OvalPrintTable As Table
             id = Request("BmcSlno")
-            OvalPrintTable = New Table
             Dim rights As DataTable = New MenuBLL().GetUserMenuData(Web.HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "LR", "S", "")
             Dim hideOption As Integer = 0
             hideOption = rights.Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count
