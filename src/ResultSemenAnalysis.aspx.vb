@@ -929,7 +929,7 @@ Partial Public Class LabResult_ResultSemenAnalysis
             hideOption = rights.Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count
 
             Dim tbFinal As New DataTable
-            Dim dv As DataRow
+            Dim rowFin As DataRow
             tbFinal.Columns.Add("BmcSlno")
             tbFinal.Columns.Add("BmcCnt")
             tbFinal.Columns.Add("BmNo")
@@ -940,31 +940,31 @@ Partial Public Class LabResult_ResultSemenAnalysis
             tbFinal.Columns.Add("SMC_SLNO")
             Dim dt As New DataTable
             dt = New LabResultBLL().GetSelectedResultForTempPrint(id)
-            For Each dr As Object In dt.Rows
-                dv = tbFinal.NewRow()
+            For Each dr As DataRow In dt.Rows
+                rowFin = tbFinal.NewRow()
                 If Not dr("tsc_printed") = "B" Then
                     If dr("tsc_resulthideParam") = "Y" Then
                         If hideOption > 0 Then
-                            dv("BmcSlno") = dr("BMC_SLNO")
-                            dv("BmcCnt") = dr("BMC_CNT")
-                            dv("BmNo") = dr("BM_NO")
-                            dv("PdCode") = dr("pd_code")
-                            dv("PdSubCode") = dr("TSC_PDCODESUB")
-                            dv("REPTYPE") = dr("PDC_TESTREPTYPE")
-                            dv("PGCODE") = dr("PG_CODE")
-                            dv("SMC_SLNO") = dr("SMC_SLNO")
-                            tbFinal.Rows.Add(dv)
+                            rowFin("BmcSlno") = dr("BMC_SLNO")
+                            rowFin("BmcCnt") = dr("BMC_CNT")
+                            rowFin("BmNo") = dr("BM_NO")
+                            rowFin("PdCode") = dr("pd_code")
+                            rowFin("PdSubCode") = dr("TSC_PDCODESUB")
+                            rowFin("REPTYPE") = dr("PDC_TESTREPTYPE")
+                            rowFin("PGCODE") = dr("PG_CODE")
+                            rowFin("SMC_SLNO") = dr("SMC_SLNO")
+                            tbFinal.Rows.Add(rowFin)
                         End If
                     Else
-                        dv("BmcSlno") = dr("BMC_SLNO")
-                        dv("BmcCnt") = dr("BMC_CNT")
-                        dv("BmNo") = dr("BM_NO")
-                        dv("PdCode") = dr("pd_code")
-                        dv("PdSubCode") = dr("TSC_PDCODESUB")
-                        dv("REPTYPE") = dr("PDC_TESTREPTYPE")
-                        dv("PGCODE") = dr("PG_CODE")
-                        dv("SMC_SLNO") = dr("SMC_SLNO")
-                        tbFinal.Rows.Add(dv)
+                        rowFin("BmcSlno") = dr("BMC_SLNO")
+                        rowFin("BmcCnt") = dr("BMC_CNT")
+                        rowFin("BmNo") = dr("BM_NO")
+                        rowFin("PdCode") = dr("pd_code")
+                        rowFin("PdSubCode") = dr("TSC_PDCODESUB")
+                        rowFin("REPTYPE") = dr("PDC_TESTREPTYPE")
+                        rowFin("PGCODE") = dr("PG_CODE")
+                        rowFin("SMC_SLNO") = dr("SMC_SLNO")
+                        tbFinal.Rows.Add(rowFin)
                     End If
                 End If
             Next
